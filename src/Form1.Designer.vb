@@ -1,0 +1,42 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1父框 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1本机开放端口 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1本机局域网IP As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Button1安卓开始工作 As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1本次扫描结果安卓 As System.Windows.Forms.TextBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Column1ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column1单号 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column1时间 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column1备注 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 复制单号ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 复制备注ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 删除选中ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 清空全部数据ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 添加备注ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1状态 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel1欢迎联系我们 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel1硬盘号 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel1程序注册 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel1振剑软件 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1搜索单号 As System.Windows.Forms.TextBox
+    Friend WithEvents DateTimePicker1开始时间 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Button1开始搜索 As System.Windows.Forms.Button
+    Friend WithEvents DateTimePicker1结束时间 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+End Class
