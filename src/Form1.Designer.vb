@@ -39,4 +39,45 @@ Partial Class Form1
     Friend WithEvents Button1开始搜索 As System.Windows.Forms.Button
     Friend WithEvents DateTimePicker1结束时间 As System.Windows.Forms.DateTimePicker
     Friend WithEvents Label6 As System.Windows.Forms.Label
+
+    Public Sub New()
+        Text = "安卓电脑条码扫描器"
+        Width = 820
+        Panel1父框 = New FlowLayoutPanel With {.Dock = DockStyle.Top}
+        TextBox1本机局域网IP = 放入(New TextBox With {.Text = Net.Dns.GetHostAddresses("").FirstOrDefault(Function(a) a.AddressFamily = Net.Sockets.AddressFamily.InterNetwork)?.ToString})
+        TextBox1本机开放端口 = 放入(New TextBox With {.Text = "8888"})
+        Button1安卓开始工作 = 放入(New Button With {.Text = "开始工作"})
+        TextBox1本次扫描结果安卓 = 放入(New TextBox)
+        TextBox1搜索单号 = 放入(New TextBox)
+        DateTimePicker1开始时间 = 放入(New DateTimePicker)
+        DateTimePicker1结束时间 = 放入(New DateTimePicker)
+        Button1开始搜索 = 放入(New Button With {.Text = "开始搜索"})
+        ContextMenuStrip1 = New ContextMenuStrip
+        With ContextMenuStrip1.Items
+            复制单号ToolStripMenuItem = .Add("复制单号")
+            复制备注ToolStripMenuItem = .Add("复制备注")
+            添加备注ToolStripMenuItem = .Add("添加备注")
+            删除选中ToolStripMenuItem = .Add("删除选中")
+            清空全部数据ToolStripMenuItem = .Add("清空全部数据")
+        End With
+        DataGridView1 = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .ContextMenuStrip = ContextMenuStrip1}
+        Column1ID = 列("ID")
+        Column1单号 = 列("单号")
+        Column1时间 = 列("时间")
+        Column1备注 = 列("备注")
+        StatusStrip1 = New StatusStrip
+        ToolStripStatusLabel1状态 = StatusStrip1.Items.Add("")
+        Controls.AddRange({DataGridView1, Panel1父框, StatusStrip1})
+        Timer1 = New Timer
+        NotifyIcon1 = New NotifyIcon With {.Icon = Icon, .Text = Text, .Visible = True}
+    End Sub
+
+    Function 放入(c As Control) As Control
+        Panel1父框.Controls.Add(c)
+        Return c
+    End Function
+
+    Function 列(标题 As String) As DataGridViewColumn
+        Return DataGridView1.Columns(DataGridView1.Columns.Add(标题, 标题))
+    End Function
 End Class
